@@ -366,7 +366,7 @@ Public Class fsua
         Dim row As DataGridViewRow
         Dim maid As String
         row = dluoi.Rows(dluoi.CurrentRow.Index())
-        maid = row.Cells(_sltruong + 2).Value.ToString
+        maid = row.Cells(_sltruong + 3).Value.ToString
         For i = 0 To ds.Tables(_bang).Rows.Count - 1
             If ds.Tables(_bang).Rows(i).Item("id").ToString = maid Then
                 CurrentRow = i
@@ -386,7 +386,7 @@ Public Class fsua
         con = New OleDb.OleDbConnection(_fdata)
         con.Open()
         Dim sqlc As String
-        Dim maid As String = row.Cells(_sltruong + 2).Value.ToString()
+        Dim maid As String = row.Cells(_sltruong + 3).Value.ToString()
         If maid <> vbNullString Then
             sqlc = "update " & _bang & " set dv=?,dl=?"
             cm.Parameters.AddWithValue("@dv", row.Cells(0).Value.ToString)
@@ -459,7 +459,7 @@ Public Class fsua
         Dim row As DataGridViewRow
         row = dluoi.Rows(dluoi.CurrentRow.Index())
         Dim sql As String
-        Dim maid As String = row.Cells(_sltruong + 2).Value.ToString()
+        Dim maid As String = row.Cells(_sltruong + 3).Value.ToString()
 
         If maid <> vbNullString Then
             Dim cm As New OleDb.OleDbCommand

@@ -10,4 +10,12 @@ Public Class BatDauTest
                  Assert.Equal("Kỳ thống kê: Tháng 3/2021", Man.Chinh.Lky.Text)
              End Sub)
     End Sub
+
+    <Fact>
+    Sub ThangSaiBaoVaGiuHopThoai()
+        Chay(Sub()
+                 Assert.Equal({"Xem lại kỳ thống kê!"}, ThongBao)
+                 Assert.True(Man.batdau.Visible)
+             End Sub, "15")
+    End Sub
 End Class

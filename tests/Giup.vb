@@ -14,6 +14,7 @@ Friend Module Giup
     Private ReadOnly viec As New Concurrent.BlockingCollection(Of Action)
     Private luong As Thread
     Private dongho As Windows.Forms.Timer
+    Private ReadOnly daxong As New HashSet(Of Form)
 
     ' Runs a test body on the UI thread, after a clean start: empty tables, no period files, and
     ' batdau's loading with the period entered.
@@ -50,6 +51,7 @@ Friend Module Giup
     Private Sub BatDau(thang As String, nam As String)
         ThongBao.Clear()
         TraLoi.Clear()
+        daxong.Clear()
         If dongho Is Nothing Then
             dongho = New Windows.Forms.Timer With {.Interval = 50}
             AddHandler dongho.Tick, AddressOf Xem
@@ -77,12 +79,19 @@ Friend Module Giup
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
             If f.GetType().Name = "MessageBoxForm" Then
                 ThongBao.Add(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
-                f.Close()
+                ' Its first button (OK, or yes to a file dialog's question whether to replace a file).
+                f.AcceptButton.PerformClick()
             ElseIf f.Visible AndAlso TraLoi.ContainsKey(f.Name) Then
                 Dim viecnay = TraLoi(f.Name)
                 TraLoi.Remove(f.Name)
-                viecnay(f)
-            ElseIf f.Visible AndAlso f.Modal Then
+                daxong.Add(f)
+                Try
+                    viecnay(f)
+                Catch ex As Exception
+                    ThongBao.Add("[" & f.Name & ": " & ex.Message & "]")
+                    f.Close()
+                End Try
+            ElseIf f.Visible AndAlso f.Modal AndAlso Not daxong.Contains(f) Then
                 ' A dialog that the test did not expect is closed and noted.
                 ThongBao.Add("[" & f.Name & "]")
                 f.Close()
@@ -127,6 +136,27 @@ Friend Module Giup
         DanhSach = dong.Select(Function(r) r.Cells(0).Value.ToString).ToList()
         tc.dluoi.CurrentCell = dong.First(Function(r) r.Cells(0).Value.ToString = ma).Cells(0)
         tc.Bchon.PerformClick()
+    End Sub
+
+    ' Types a path into a save dialog (its form has no name) and clicks Save.
+    Friend Sub ChonFile(duongdan As String)
+        TraLoi("") = Sub(f)
+                         f.BeginInvoke(New Action(Sub()
+                                                      f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = duongdan
+                                                      f.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+                                                  End Sub))
+                     End Sub
+    End Sub
+
+    ' Makes the period file data\B18<kỳ>.t01, a copy of the empty data.mdb, with the rows given as
+    ' "table unit article C3".
+    Friend Sub KyFile(ky As String, ParamArray dong() As String)
+        Dim tep = "data\B18" & ky & ".t01"
+        IO.File.Copy((_thumuc & "data\data.mdb").Replace("\", "/"), (_thumuc & tep).Replace("\", "/"))
+        For Each d In dong
+            Dim o = d.Split(" "c)
+            Sql($"insert into {o(0)} (dv,dl,c3) values ('{o(1)}','{o(2)}',{o(3)})", tep)
+        Next
     End Sub
 
     ' Enters a new row through nhap at the level bang, as a user does: unit, article, C3, C4, ...
