@@ -722,6 +722,7 @@ Partial Class fsua
         '
         'dluoi
         '
+        Me.dluoi.AllowUserToAddRows = False
         Me.dluoi.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)

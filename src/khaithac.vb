@@ -278,7 +278,7 @@ Public Class khaithac
         Tdieuluat.Text = _xgiatri
     End Sub
 
-    Private Sub Ttuthang_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Ttuthang_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Ttuthang.KeyPress
         If e.KeyChar <> ChrW(Keys.Back) Then
             If Char.IsNumber(e.KeyChar) = False Then
                 e.Handled = True
@@ -286,7 +286,7 @@ Public Class khaithac
         End If
     End Sub
 
-    Private Sub Ttunam_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Ttunam_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Ttunam.KeyPress
         If e.KeyChar <> ChrW(Keys.Back) Then
             If Char.IsNumber(e.KeyChar) = False Then
                 e.Handled = True
@@ -294,7 +294,7 @@ Public Class khaithac
         End If
     End Sub
 
-    Private Sub Tdenthang_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Tdenthang_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Tdenthang.KeyPress
         If e.KeyChar <> ChrW(Keys.Back) Then
             If Char.IsNumber(e.KeyChar) = False Then
                 e.Handled = True
@@ -302,7 +302,7 @@ Public Class khaithac
         End If
     End Sub
 
-    Private Sub Tdennam_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Tdennam_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Tdennam.KeyPress
         If e.KeyChar <> ChrW(Keys.Back) Then
             If Char.IsNumber(e.KeyChar) = False Then
                 e.Handled = True

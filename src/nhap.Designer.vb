@@ -721,6 +721,7 @@ Partial Class nhap
         '
         'dluoi
         '
+        Me.dluoi.AllowUserToAddRows = False
         Me.dluoi.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)

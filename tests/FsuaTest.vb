@@ -41,28 +41,35 @@ Public Class FsuaTest
                  Dim f = Man.fsua
                  f.Show()
                  Bam(f.Bshowdata)
-                 Assert.Equal(2, SoDong(f.dluoi))
+                 Assert.Equal({"173", "123"}, DieuLuat(f.dluoi))
+                 ' A filter that matches nothing, then cleared, lists every row again.
+                 Assert.Empty(Loc(f, "T01", "174"))
+                 Assert.Equal({"173", "123"}, Loc(f, "", ""))
                  f.dluoi.CurrentCell = f.dluoi.Rows(1).Cells(0)
                  Bam(f.bthungt)
                  Assert.Equal("123", f.Tdl.Text)
                  Assert.Equal("c5<c6; c7>c3; ", f.dsloi.Text)
-                 f.Close()
 
-                 f = Man.fsua
-                 f.Show()
+                 ' After the grid's "Ghi lại" and "Xóa" the grid lists the reloaded rows, and "Quay
+                 ' lại" shows the chosen one.
                  Bam(f.Bshowdata)
-                 Sua(f.dluoi, 0, 3, "0")
+                 Sua(f.dluoi, 0, 2, "0")
                  Bam(f.Button2)
-                 Assert.Equal(0L, Sql("select c4 from tdata where dl='173'").Rows(0)(0))
-                 f.Close()
-
-                 f = Man.fsua
-                 f.Show()
-                 Bam(f.Bshowdata)
-                 Assert.Equal(1, SoDong(f.dluoi))
+                 Assert.Equal(0L, Sql("select c3 from tdata where dl='173'").Rows(0)(0))
+                 Assert.Equal({"173", "123"}, DieuLuat(f.dluoi))
                  f.dluoi.CurrentCell = f.dluoi.Rows(0).Cells(0)
+                 Bam(f.bthungt)
+                 Assert.Equal("173", f.Tdl.Text)
+                 Assert.Equal("0", f.TextBox1.Text)
+                 Bam(f.Bshowdata)
+                 f.dluoi.CurrentCell = f.dluoi.Rows(1).Cells(0)
                  Bam(f.Button3)
                  Assert.Equal({"173", "174"}, Sql("select dl from tdata").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+                 Assert.Equal({"173"}, DieuLuat(f.dluoi))
+                 f.dluoi.CurrentCell = f.dluoi.Rows(0).Cells(0)
+                 Bam(f.bthungt)
+                 Assert.Equal("173", f.Tdl.Text)
+                 Assert.Equal("c3<c4; ", f.dsloi.Text)
                  Assert.Equal({"Một bản ghi đã được cập nhật!", "Một bản ghi đã xóa!"}, ThongBao)
              End Sub)
     End Sub

@@ -183,9 +183,27 @@ Friend Module Giup
         luoi.EndEdit()
     End Sub
 
-    ' The rows that a grid shows, without the row for a new entry.
-    Friend Function SoDong(luoi As DataGridView) As Integer
-        Return luoi.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
+    ' The articles (column dl) of the rows that a grid shows, without the row for a new entry.
+    Friend Function DieuLuat(luoi As DataGridView) As String()
+        Return luoi.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(1).Value.ToString).ToArray()
+    End Function
+
+    ' Filters the list of nhap or fsua by unit and article with "Lọc", and returns the articles
+    ' it then lists.
+    Friend Function Loc(f As Form, madonvi As String, madieuluat As String) As String()
+        Dim o = Function(ten As String) f.Controls.Find(ten, True)(0)
+        o("ldv").Text = madonvi
+        o("ldong").Text = madieuluat
+        Bam(o("Button1"))
+        Return DieuLuat(o("dluoi"))
+    End Function
+
+    ' Sends a typed character through a box's key handling, as a key press does; True when the
+    ' box refuses it.
+    Friend Function Phim(hop As Control, c As Char) As Boolean
+        Dim e As New KeyPressEventArgs(c)
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(hop, {e})
+        Return e.Handled
     End Function
 
     ' Runs SQL on data.mdb (or another file) and returns what it selects.

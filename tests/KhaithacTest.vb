@@ -78,6 +78,11 @@ Public Class KhaithacTest
         Chay(Sub()
                  CacKy()
                  Dim f = MoKhaiThac("15/2020", "2/2021")
+                 ' The four period boxes refuse a letter, such as O typed for a zero, and keep digits.
+                 For Each hop In {f.Ttuthang, f.Ttunam, f.Tdenthang, f.Tdennam}
+                     Assert.True(Phim(hop, "O"c))
+                     Assert.False(Phim(hop, "0"c))
+                 Next
                  Bam(f.Bthuchien)
                  Assert.Equal({"Xem lại kỳ thống kê!- Kết quả sẽ không chính xác"}, ThongBao)
                  f.RadioButton13.Checked = True

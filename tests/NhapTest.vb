@@ -101,16 +101,11 @@ Public Class NhapTest
                  _bang = "tdata"
                  Dim f = Man.nhap
                  f.Show()
-                 Dim go = Function(hop As Control, c As Char)
-                              Dim e As New KeyPressEventArgs(c)
-                              GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(hop, {e})
-                              Return e.Handled
-                          End Function
-                 Assert.False(go(f.TextBox1, "7"c))
-                 Assert.False(go(f.TextBox20, ChrW(Keys.Back)))
-                 Assert.True(go(f.TextBox1, "a"c))
-                 Assert.True(go(f.TextBox1, "-"c))
-                 Assert.False(go(f.dv, "a"c))
+                 Assert.False(Phim(f.TextBox1, "7"c))
+                 Assert.False(Phim(f.TextBox20, ChrW(Keys.Back)))
+                 Assert.True(Phim(f.TextBox1, "a"c))
+                 Assert.True(Phim(f.TextBox1, "-"c))
+                 Assert.False(Phim(f.dv, "a"c))
              End Sub)
     End Sub
 
@@ -125,15 +120,12 @@ Public Class NhapTest
                  f.Show()
                  Bam(f.Bshowdata)
                  Assert.True(f.thung.Visible)
-                 Assert.Equal(3, SoDong(f.dluoi))
-                 f.ldv.Text = "T01"
-                 f.ldong.Text = "174"
-                 Bam(f.Button1)
-                 Assert.Equal(1, SoDong(f.dluoi))
-                 f.ldv.Text = ""
-                 f.ldong.Text = "123"
-                 Bam(f.Button1)
-                 Assert.Equal(1, SoDong(f.dluoi))
+                 Assert.Equal({"173", "174", "123"}, DieuLuat(f.dluoi))
+                 Assert.Equal({"174"}, Loc(f, "T01", "174"))
+                 ' A filter that matches nothing, then cleared, lists every row again.
+                 Assert.Empty(Loc(f, "T01", "999"))
+                 Assert.Equal({"173", "174", "123"}, Loc(f, "", ""))
+                 Assert.Equal({"123"}, Loc(f, "", "123"))
                  ' "Quay lại" shows the row chosen in the grid.
                  f.dluoi.CurrentCell = f.dluoi.Rows(0).Cells(0)
                  Bam(f.bthungt)
@@ -141,22 +133,32 @@ Public Class NhapTest
                  Assert.Equal("123", f.Tdl.Text)
                  Assert.Equal("3", f.TextBox1.Text)
 
-                 ' "Ghi lại" saves the current grid row; "Xóa" deletes it. Each starts from a new
-                 ' window, as Mono's grid loses rows when its table is filtered or refilled again.
-                 f.Close()
-                 f = Man.nhap
-                 f.Show()
+                 ' "Ghi lại" saves the current grid row and "Xóa" deletes it; the grid then lists the
+                 ' table's rows again, and "Quay lại" shows the chosen one.
                  Bam(f.Bshowdata)
+                 Loc(f, "", "")
                  Sua(f.dluoi, 1, 2, "9")
                  Bam(f.Button2)
                  Assert.Equal(9L, Sql("select c3 from tdata where dl='174'").Rows(0)(0))
-                 f.Close()
-                 f = Man.nhap
-                 f.Show()
+                 Assert.Equal({"173", "174", "123"}, DieuLuat(f.dluoi))
+                 f.dluoi.CurrentCell = f.dluoi.Rows(1).Cells(0)
+                 Bam(f.bthungt)
+                 Assert.Equal("174", f.Tdl.Text)
+                 Assert.Equal("9", f.TextBox1.Text)
                  Bam(f.Bshowdata)
                  f.dluoi.CurrentCell = f.dluoi.Rows(2).Cells(0)
                  Bam(f.Button3)
                  Assert.Equal({"T01173", "T01174"}, Sql("select dv||dl from tdata").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+                 Assert.Equal({"173", "174"}, DieuLuat(f.dluoi))
+                 f.dluoi.CurrentCell = f.dluoi.Rows(1).Cells(0)
+                 Bam(f.bthungt)
+                 Assert.Equal("174", f.Tdl.Text)
+                 ' So does the grid shown again after the record view's own "Ghi".
+                 f.TextBox1.Text = "8"
+                 Bam(f.Bghi)
+                 Bam(f.Bshowdata)
+                 Assert.Equal({"173", "174"}, DieuLuat(f.dluoi))
+                 Assert.Equal("8", f.dluoi.Rows(1).Cells(2).Value.ToString)
                  Assert.Equal({"Một bản ghi đã được cập nhật!", "Một bản ghi đã xóa!"}, ThongBao)
              End Sub)
     End Sub
