@@ -344,6 +344,7 @@ Public Class fsua
     Private Sub Bthoat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bthoat.Click
         If Tid.Text = vbNullString Then Bghi_Click(sender, e)
         ds.Dispose()
+        dluoi.DataSource = Nothing
         ds.Clear()
         con.Close()
         Me.Close()
