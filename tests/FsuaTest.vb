@@ -77,27 +77,11 @@ Public Class FsuaTest
                  Bam(f.Bthoat)
                  Them("hdata", "H01", "173", 1, 2)
                  Them("hdata", "H02", "123", 0, 0, 1, 3, 2)
-                 Dim huyen As String() = Nothing, dachon As String = Nothing
-                 TraLoi("fsua") = Sub(g)
-                                      Bam(Man.fsua.Bshowdata)
-                                      Man.fsua.dluoi.CurrentCell = Man.fsua.dluoi.Rows(0).Cells(0)
-                                      Bam(Man.fsua.bthungt)
-                                      Bam(Man.fsua.Bthoat)
-                                  End Sub
-                 Man.Chinh.ToolStripMenuItem1.PerformClick()
+                 DanhSachQuaMenu(Man.Chinh.ToolStripMenuItem1, "fsua", 0)
                  TraLoi("fsua") = Sub(g) Bam(Man.fsua.Bthoat)
                  Man.Chinh.ToolStripMenuItem1.PerformClick()
-                 TraLoi("fsua") = Sub(g)
-                                      Bam(Man.fsua.Bshowdata)
-                                      huyen = DieuLuat(Man.fsua.dluoi)
-                                      Man.fsua.dluoi.CurrentCell = Man.fsua.dluoi.Rows(1).Cells(0)
-                                      Bam(Man.fsua.bthungt)
-                                      dachon = Man.fsua.dv.Text & Man.fsua.Tdl.Text
-                                      Bam(Man.fsua.Bthoat)
-                                  End Sub
-                 Man.Chinh.ToolStripMenuItem3.PerformClick()
-                 Assert.Equal({"173", "123"}, huyen)
-                 Assert.Equal("H02123", dachon)
+                 Assert.Equal({"173", "123"}, DanhSachQuaMenu(Man.Chinh.ToolStripMenuItem3, "fsua", 1))
+                 Assert.Equal("H02123", Man.fsua.dv.Text & Man.fsua.Tdl.Text)
              End Sub)
     End Sub
 

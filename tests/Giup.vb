@@ -198,6 +198,25 @@ Friend Module Giup
         Return DieuLuat(o("dluoi"))
     End Function
 
+    ' Opens nhap or fsua (ten) through a menu item of Chinh, as a user does, and there presses
+    ' ">|", "Hiện danh sách", "Quay lại" on row dong of the grid and "Thoát". Returns the articles
+    ' that the grid listed.
+    Friend Function DanhSachQuaMenu(muc As ToolStripMenuItem, ten As String, dong As Integer) As String()
+        Dim danhsach As String() = Nothing
+        TraLoi(ten) = Sub(f)
+                          Dim o = Function(nut As String) f.Controls.Find(nut, True)(0)
+                          Bam(o("last"))
+                          Bam(o("Bshowdata"))
+                          Dim luoi As DataGridView = o("dluoi")
+                          danhsach = DieuLuat(luoi)
+                          luoi.CurrentCell = luoi.Rows(dong).Cells(0)
+                          Bam(o("bthungt"))
+                          Bam(o("Bthoat"))
+                      End Sub
+        muc.PerformClick()
+        Return danhsach
+    End Function
+
     ' Sends a typed character through a box's key handling, as a key press does; True when the
     ' box refuses it.
     Friend Function Phim(hop As Control, c As Char) As Boolean

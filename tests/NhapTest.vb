@@ -166,29 +166,11 @@ Public Class NhapTest
                  Bam(f.Bthoat)
                  Them("hdata", "H01", "173", 1)
                  Them("hdata", "H02", "123", 2)
-                 Dim huyen As String() = Nothing, dachon As String = Nothing
-                 TraLoi("nhap") = Sub(g)
-                                      Bam(Man.nhap.last)
-                                      Bam(Man.nhap.Bshowdata)
-                                      Man.nhap.dluoi.CurrentCell = Man.nhap.dluoi.Rows(0).Cells(0)
-                                      Bam(Man.nhap.bthungt)
-                                      Bam(Man.nhap.Bthoat)
-                                  End Sub
-                 Man.Chinh.CậpNhậtDữLiệuToolStripMenuItem.PerformClick()
+                 DanhSachQuaMenu(Man.Chinh.CậpNhậtDữLiệuToolStripMenuItem, "nhap", 0)
                  TraLoi("nhap") = Sub(g) Bam(Man.nhap.Bthoat)
                  Man.Chinh.CậpNhậtDữLiệuToolStripMenuItem.PerformClick()
-                 TraLoi("nhap") = Sub(g)
-                                      Bam(Man.nhap.last)
-                                      Bam(Man.nhap.Bshowdata)
-                                      huyen = DieuLuat(Man.nhap.dluoi)
-                                      Man.nhap.dluoi.CurrentCell = Man.nhap.dluoi.Rows(1).Cells(0)
-                                      Bam(Man.nhap.bthungt)
-                                      dachon = Man.nhap.dv.Text & Man.nhap.Tdl.Text & Man.nhap.TextBox1.Text
-                                      Bam(Man.nhap.Bthoat)
-                                  End Sub
-                 Man.Chinh.CậpNhậtDữLiệuToolStripMenuItem1.PerformClick()
-                 Assert.Equal({"173", "123"}, huyen)
-                 Assert.Equal("H021232", dachon)
+                 Assert.Equal({"173", "123"}, DanhSachQuaMenu(Man.Chinh.CậpNhậtDữLiệuToolStripMenuItem1, "nhap", 1))
+                 Assert.Equal("H021232", Man.nhap.dv.Text & Man.nhap.Tdl.Text & Man.nhap.TextBox1.Text)
              End Sub)
     End Sub
 End Class
