@@ -174,7 +174,13 @@ Public Class fsua
             con.Open()
             cm.CommandText = sqlt
             cm.Connection = con
-            cm.ExecuteNonQuery()
+            Try
+                cm.ExecuteNonQuery()
+            Catch ex As Exception
+                con.Close()
+                MsgBox("Dữ liệu chưa hợp lệ!")
+                Exit Sub
+            End Try
             cm.Dispose()
             ' Reloading with the same query refreshes coloi and the error list. Rows now free of
             ' errors leave the set.
@@ -187,7 +193,8 @@ Public Class fsua
             con.Close()
             ' A new row is shown as the last one, although its position in the reload is decided
             ' by the database.
-            Call ShowData(ds.Tables(_bang).Rows.Count - 1)
+            CurrentRow = ds.Tables(_bang).Rows.Count - 1
+            Call ShowData(CurrentRow)
         Else
 
             sqlt = "update " & _bang & " set dv=?,dl=?"
@@ -203,7 +210,13 @@ Public Class fsua
             con.Open()
             cm.CommandText = sqlt
             cm.Connection = con
-            cm.ExecuteNonQuery()
+            Try
+                cm.ExecuteNonQuery()
+            Catch ex As Exception
+                con.Close()
+                MsgBox("Dữ liệu chưa hợp lệ!")
+                Exit Sub
+            End Try
             cm.Dispose()
             ds.Dispose()
             da.Dispose()
@@ -320,6 +333,7 @@ Public Class fsua
             da.Dispose()
             con.Close()
             ' After a delete the view returns to the first flagged row.
+            CurrentRow = 0
             Call ShowData(0)
         End If
     End Sub
@@ -421,12 +435,12 @@ Public Class fsua
             sqlc = sqlc & ")"
 
         End If
-        ' A failed statement only shows a message. The reload and the confirmation below still
-        ' run.
+        ' A failed statement only shows a message. The reload below still runs.
         Try
             cm.CommandText = sqlc
             cm.Connection = con
             cm.ExecuteNonQuery()
+            MsgBox("Một bản ghi đã được cập nhật!")
         Catch ex As Exception
             MsgBox("Dữ liệu chưa hợp lệ!")
         End Try
@@ -435,7 +449,6 @@ Public Class fsua
         da.Fill(ds, _bang)
         con.Close()
         cm.Dispose()
-        MsgBox("Một bản ghi đã được cập nhật!")
 
     End Sub
 
@@ -472,6 +485,7 @@ Public Class fsua
                 cm = New OleDb.OleDbCommand(sql, con)
                 cm.Parameters.AddWithValue("@id", maid)
                 cm.ExecuteNonQuery()
+                MsgBox("Một bản ghi đã xóa!")
             Catch ex As Exception
                 MsgBox("Dữ liệu chưa hợp lệ!")
             End Try
@@ -481,7 +495,6 @@ Public Class fsua
             da.Dispose()
             con.Close()
             cm.Dispose()
-            MsgBox("Một bản ghi đã xóa!")
         End If
     End Sub
 

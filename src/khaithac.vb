@@ -15,11 +15,11 @@ Public Class khaithac
         Dim tn, dn, tt, dt, nam As Integer
         Dim tcong As String
         nam = 0
-        If Ttunam.Text <> Nothing Then tn = Ttunam.Text
-        If Tdennam.Text <> Nothing Then dn = Tdennam.Text
-        If Ttuthang.Text <> Nothing Then tt = Ttuthang.Text
-        If Tdenthang.Text <> Nothing Then dt = Tdenthang.Text
-        If mnam.Text <> Nothing Then nam = mnam.Text
+        If IsNumeric(Ttunam.Text) Then tn = Ttunam.Text
+        If IsNumeric(Tdennam.Text) Then dn = Tdennam.Text
+        If IsNumeric(Ttuthang.Text) Then tt = Ttuthang.Text
+        If IsNumeric(Tdenthang.Text) Then dt = Tdenthang.Text
+        If IsNumeric(mnam.Text) Then nam = mnam.Text
         tcong = "Cộng dồn "
         If nam > 0 Then
             tn = nam
@@ -35,9 +35,9 @@ Public Class khaithac
                 End If
             Next
         End If
-        ' Months 13 and 14 are the 6- and 12-month codes, so up to 14 is allowed. An empty field
-        ' leaves its value at 0, which this check rejects.
-        If tt < 1 Or dt < 1 Or tt > 14 Or dt > 14 Or tn < 2019 Or dn < tn Then
+        ' Months 13 and 14 are the 6- and 12-month codes, so up to 14 is allowed. An empty or
+        ' non-numeric field leaves its value at 0, which this check rejects.
+        If tt < 1 Or dt < 1 Or tt > 14 Or dt > 14 Or tn < 2019 Or dn < tn Or (dn = tn And dt < tt) Then
             MsgBox("Xem lại kỳ thống kê!- Kết quả sẽ không chính xác")
             Exit Sub
         End If
@@ -167,13 +167,13 @@ Public Class khaithac
                 tsql = tsql & " INTO [Excel 12.0 Xml;DATABASE=" & Path.ChangeExtension(fname, Nothing) & ".xlsx;HDR=Yes;].[tonghop] " & tong
                 myCommand = New OleDbCommand(tsql, myConnect)
                 myCommand.ExecuteNonQuery()
+                MsgBox("Đã thực hiện xong!")
             Catch ex As Exception
                 MsgBox("Tên file không hợp lệ hoặc đã tồn tại!")
             End Try
 
             myConnect.Close()
             myCommand.Dispose()
-            MsgBox("Đã thực hiện xong!")
         Else
             ' The connection was closed earlier, and Fill opens and closes a closed connection by
             ' itself.

@@ -154,13 +154,19 @@ Public Class nhap
                 Next
                 s += ")"
                 con.Open()
-                cm = New OleDbCommand(s, con)
-                cm.Parameters.AddWithValue("?", dv.Text)
-                cm.Parameters.AddWithValue("?", Tdl.Text)
-                For i = 1 To _sltruong
-                    cm.Parameters.AddWithValue("?", CDbl(Controls("textbox" & i.ToString).Text))
-                Next
-                cm.ExecuteNonQuery()
+                Try
+                    cm = New OleDbCommand(s, con)
+                    cm.Parameters.AddWithValue("?", dv.Text)
+                    cm.Parameters.AddWithValue("?", Tdl.Text)
+                    For i = 1 To _sltruong
+                        cm.Parameters.AddWithValue("?", CDbl(Controls("textbox" & i.ToString).Text))
+                    Next
+                    cm.ExecuteNonQuery()
+                Catch ex As Exception
+                    con.Close()
+                    MsgBox("Dữ liệu chưa hợp lệ!")
+                    Exit Sub
+                End Try
                 cm.Dispose()
 
                 ds.Dispose()
@@ -186,14 +192,20 @@ Public Class nhap
                 s += " where id=?"
 
                 con.Open()
-                cm = New OleDbCommand(s, con)
-                cm.Parameters.AddWithValue("?", dv.Text)
-                cm.Parameters.AddWithValue("?", Tdl.Text)
-                For i = 1 To _sltruong
-                    cm.Parameters.AddWithValue("?", CDbl(Controls("textbox" & i.ToString).Text))
-                Next
-                cm.Parameters.AddWithValue("?", CLng(Tid.Text))
-                cm.ExecuteNonQuery()
+                Try
+                    cm = New OleDbCommand(s, con)
+                    cm.Parameters.AddWithValue("?", dv.Text)
+                    cm.Parameters.AddWithValue("?", Tdl.Text)
+                    For i = 1 To _sltruong
+                        cm.Parameters.AddWithValue("?", CDbl(Controls("textbox" & i.ToString).Text))
+                    Next
+                    cm.Parameters.AddWithValue("?", CLng(Tid.Text))
+                    cm.ExecuteNonQuery()
+                Catch ex As Exception
+                    con.Close()
+                    MsgBox("Dữ liệu chưa hợp lệ!")
+                    Exit Sub
+                End Try
                 cm.Dispose()
 
                 ds.Dispose()
@@ -455,6 +467,7 @@ Public Class nhap
                 cm.Parameters.AddWithValue("?", p)
             Next
             cm.ExecuteNonQuery()
+            MsgBox("Một bản ghi đã được cập nhật!")
         Catch ex As Exception
             MsgBox("Dữ liệu chưa hợp lệ!")
         End Try
@@ -464,7 +477,6 @@ Public Class nhap
         adt.Fill(ds, _bang)
         con.Close()
         cm.Dispose()
-        MsgBox("Một bản ghi đã được cập nhật!")
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -474,11 +486,11 @@ Public Class nhap
         ' expression, for example " true  and dl='x'".
         kq = " true "
         If ldv.Text <> Nothing Then
-            kq = " dv='" + ldv.Text + "'"
+            kq = " dv='" + ldv.Text.Replace("'", "''") + "'"
         End If
 
         If ldong.Text <> Nothing Then
-            kq += " and dl='" + ldong.Text + "'"
+            kq += " and dl='" + ldong.Text.Replace("'", "''") + "'"
         End If
 
         ' The bound grid shows the table's DefaultView, so setting the filter here changes which
@@ -504,6 +516,7 @@ Public Class nhap
                 cm = New OleDb.OleDbCommand(sql, con)
                 cm.Parameters.AddWithValue("?", CLng(ma))
                 cm.ExecuteNonQuery()
+                MsgBox("Một bản ghi đã xóa!")
             Catch ex As Exception
                 MsgBox("Dữ liệu chưa hợp lệ!")
             End Try
@@ -514,7 +527,6 @@ Public Class nhap
             adt.Dispose()
             con.Close()
             cm.Dispose()
-            MsgBox("Một bản ghi đã xóa!")
 
         End If
     End Sub

@@ -83,9 +83,13 @@ Public Class KhaithacTest
                      Assert.True(Phim(hop, "O"c))
                      Assert.False(Phim(hop, "0"c))
                  Next
+                 ' Month 15 is refused with a message, and so is a year with a letter in it, as
+                 ' pasted into the 6-month year box.
                  Bam(f.Bthuchien)
-                 Assert.Equal({"Xem lại kỳ thống kê!- Kết quả sẽ không chính xác"}, ThongBao)
                  f.RadioButton13.Checked = True
+                 f.mnam.Text = "2O22"
+                 Bam(f.Bthuchien)
+                 Assert.Equal({"Xem lại kỳ thống kê!- Kết quả sẽ không chính xác", "Xem lại kỳ thống kê!- Kết quả sẽ không chính xác"}, ThongBao)
                  f.mnam.Text = "2022"
                  Assert.Equal({"123 Tội giết người 7", "173 Tội trộm cắp tài sản 64"}, KhaiThac(f))
                  Assert.Contains("thoigian: 6 tháng  2022", f.ReportViewer1.Controls.OfType(Of Label).First().Text)
@@ -110,7 +114,7 @@ Public Class KhaithacTest
                  End Using
                  ChonFile(tep & ".xlsx")
                  Bam(f.Bthuchien)
-                 Assert.Equal({"Đã thực hiện xong!", "Tên file không hợp lệ hoặc đã tồn tại!", "Đã thực hiện xong!"}, ThongBao.Where(Function(t) Not t.Contains("exists")))
+                 Assert.Equal({"Đã thực hiện xong!", "Tên file không hợp lệ hoặc đã tồn tại!"}, ThongBao.Where(Function(t) Not t.Contains("exists")))
                  IO.File.Delete(tep & ".xlsx")
              End Sub)
     End Sub

@@ -19,9 +19,12 @@ Public Class NhapTest
                  Assert.Equal("173", f.Tdl.Text)
                  Assert.Equal("Tội trộm cắp tài sản", f.Ltendl.Text)
 
-                 ' "Ghi" inserts, then updates the same row.
+                 ' "Ghi" inserts, then updates the same row; a pasted letter is refused, and the
+                 ' corrected value is saved.
                  f.TextBox1.Text = "5"
                  f.TextBox2.Text = "2"
+                 Bam(f.Bghi)
+                 f.TextBox1.Text = "7a"
                  Bam(f.Bghi)
                  f.TextBox1.Text = "7"
                  Bam(f.Bghi)
@@ -54,7 +57,7 @@ Public Class NhapTest
                  Bam(f.last)
                  Assert.Equal("174", f.Tdl.Text)
                  Bam(f.Bxoa)
-                 Assert.Equal({"Bản ghi đầu!", "Bản ghi cuối!", "Một bản ghi đã bị xoá!"}, ThongBao)
+                 Assert.Equal({"Dữ liệu chưa hợp lệ!", "Bản ghi đầu!", "Bản ghi cuối!", "Một bản ghi đã bị xoá!"}, ThongBao)
                  Assert.Equal("173", f.Tdl.Text)
                  Assert.Equal({"173"}, Sql("select dl from tdata").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
              End Sub)
