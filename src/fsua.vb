@@ -1,6 +1,6 @@
 Public Class fsua
     Private ds As New DataSet
-    Private Sub nhap_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub fsua_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim da As New OleDb.OleDbDataAdapter
         ' The first two letters of the table name pick the window title. Other prefixes keep the
         ' designer title.
@@ -126,7 +126,7 @@ Public Class fsua
     Dim msql As String
     Dim bgmoi As Boolean = False
     Dim con As New OleDb.OleDbConnection
-    Private Sub nhap_down(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub fsua_down(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         ' KeyPreview lets the form see these keys first. Suppressing them stops the focused
         ' control from also acting on Enter or the arrows.
