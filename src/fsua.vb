@@ -143,7 +143,7 @@ Public Class fsua
     Private Sub txt_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         ' Allows backspace and digits only. Minus signs, decimal points and pasted text are not
         ' handled here.
-        If e.KeyChar = Chr(8) Then Exit Sub
+        If e.KeyChar = ChrW(Keys.Back) Then Exit Sub
         If Char.IsNumber(e.KeyChar) Then Exit Sub
         e.Handled = True
     End Sub
